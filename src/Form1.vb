@@ -32,7 +32,7 @@ Public Class Form1
     ''' Only exact black sets a bit. For example, black at offsets 0 and 2 with the rest white gives
     ''' 1 + 4 = 5.
     ''' </summary>
-    Private Sub Copy()
+    Public Sub Copy(ByVal BM As Bitmap)
         Dim Y, X, Y2, Y3, YY, Wert As Integer
         Dim X3, XX As Integer
         PB2.Image = BM2
@@ -106,7 +106,7 @@ Public Class Form1
                 If y > 20 Then Exit Do
             Loop
 
-            Copy()
+            Copy(BM)
 
 
         Catch ex As Exception
@@ -205,13 +205,20 @@ Public Class Form1
     End Sub
 
     Private Sub Send_UDP(ByVal Invers As Boolean)
+        Send_UDP(Invers, LBHell.Text, FMain.TBIP.Text)
+    End Sub
+
+    ''' <summary>
+    ''' Sends the frame that Copy packed last, with the brightness and to the address given.
+    ''' </summary>
+    Public Sub Send_UDP(ByVal Invers As Boolean, ByVal Helligkeit As String, ByVal IP As String)
         ' &HA5 marks an inverted frame and &HA4 a normal one.
         Daten(0) = If(Invers, &HA5, &HA4)
-        Dim Hell As Byte = Integer.Parse(LBHell.Text)
+        Dim Hell As Byte = Integer.Parse(Helligkeit)
         Daten(200) = Hell
         Cl.EnableBroadcast = True
         ' Sends 201 bytes, indices 0 to 200, so the brightness in Daten(200) is included.
-        Me.Text = Cl.Send(Daten, 201, "192.168.178.99", 6556).ToString
+        Me.Text = Cl.Send(Daten, 201, IP, 6556).ToString
     End Sub
 
 
