@@ -70,7 +70,11 @@ Public Class FMain
     End Sub
 
     Private Sub BLoeschen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BLoeschen.Click
-        If TV.SelectedNode IsNot Nothing Then TV.SelectedNode.Remove()
+        Dim Knoten As TreeNode = TV.SelectedNode
+        If Knoten Is Nothing Then Return
+        ' An element's set stays selected and is drawn without it.
+        TV.SelectedNode = Knoten.Parent
+        Knoten.Remove()
         Set_Zeichnen()
     End Sub
 
