@@ -14,30 +14,12 @@ Module Hilfen
         Return F
     End Function
 
-    ''' <summary>
-    ''' LED.XML goes to the working directory, so each test gets a folder of its own.
-    ''' </summary>
-    Public Sub EigenerOrdner()
-        Dim Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
-        IO.Directory.CreateDirectory(Ordner)
-        Environment.CurrentDirectory = Ordner
-    End Sub
-
     Public Function NeuesFMain() As FMain
         Dim F As New FMain
         F.TBIP.Text = "127.0.0.1"
         F.Show()
         Return F
     End Function
-
-    ''' <summary>
-    ''' Closes the forms that a test opened; the default FMain stays for the next.
-    ''' </summary>
-    Public Sub Aufraeumen()
-        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
-            If F IsNot LEDDisplay.My.MyProject.Forms.FMain Then F.Dispose()
-        Next
-    End Sub
 
     Public Sub Warte(ByVal ms As Integer)
         Dim Ende As Date = Now.AddMilliseconds(ms)
@@ -89,3 +71,24 @@ Module Hilfen
     End Function
 
 End Module
+
+''' <summary>
+''' Each test runs in a folder of its own, where LED.XML goes, and the forms that it opened are
+''' closed after it; the default FMain stays for the next.
+''' </summary>
+Public MustInherit Class Testfall
+    Implements IDisposable
+
+    Public Sub New()
+        Dim Ordner As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(Ordner)
+        Environment.CurrentDirectory = Ordner
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        For Each F As Form In Application.OpenForms.Cast(Of Form).ToList
+            If F IsNot LEDDisplay.My.MyProject.Forms.FMain Then F.Dispose()
+        Next
+    End Sub
+
+End Class

@@ -2,15 +2,7 @@
 ''' One test for each job of the program, through FMain and Form1 as a user works them.
 ''' </summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Public Sub New()
-        EigenerOrdner()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Aufraeumen()
-    End Sub
+    Inherits Testfall
 
     <Fact> Sub Start_OpensFMainAsMainForm()
         Dim App As New LEDDisplay.My.MyApplication

@@ -2,15 +2,7 @@
 ''' The rules and error paths that the jobs rest on.
 ''' </summary>
 Public Class RuleTests
-    Implements IDisposable
-
-    Public Sub New()
-        EigenerOrdner()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        Aufraeumen()
-    End Sub
+    Inherits Testfall
 
     Private Function NeuerInterpreter(ByVal TBIP As TextBox, ByVal CBHelligkeit As ComboBox) As Interpreter
         Return New Interpreter(New PictureBox, New Bitmap(96, 16), Color.Black, TBIP, CBHelligkeit)

@@ -1,9 +1,6 @@
 ' Stand-in for the 96×16 LED panel, which cannot be had here: listens on UDP port 6556 and prints
 ' each 201-byte frame that it receives as the mode, the brightness and 16 lines of 96 characters,
 ' '#' for a lit LED and '.' for a dark one.
-Imports System.Net
-Imports System.Net.Sockets
-
 Module Program
     ' The panel's byte order, as Form1 writes it: entry k of a band is row k \ 4, bytes k Mod 4.
     ReadOnly Umsetzung() As Integer = {52, 56, 60, 64, 4, 8, 12, 16, 20, 24, 28, 32, 36, 40, 44, 48, 51, 55, 59, 63, 3, 7, 11, 15, 19, 23, 27, 31, 35, 39, 43, 47, 50, 54, 58, 62, 2, 6, 10, 14, 18, 22, 26, 30, 34, 38, 42, 46, 49, 53, 57, 61, 1, 5, 9, 13, 17, 21, 25, 29, 33, 37, 41, 45}
