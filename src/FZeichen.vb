@@ -12,6 +12,11 @@ Public Class FZeichen
             l.Font = f
         Next
         Me.ShowDialog()
+        ' The labels go back to the form's font, so the next call sets its own and this one can go.
+        For Each l As Label In Labels
+            l.Font = Nothing
+        Next
+        f.Dispose()
     End Sub
 
     Private Sub Init_Labels()

@@ -45,7 +45,9 @@ Public Class Form1
             For Y = 0 To 15
                 Dim A As Color = BM.GetPixel(X, Y)
                 ' The preview is scaled 4×, so BM2 must be 384×64.
-                MyGraphicsMem.FillRectangle(New SolidBrush(A), X * 4, Y * 4, 4, 4)
+                Using Pinsel As New SolidBrush(A)
+                    MyGraphicsMem.FillRectangle(Pinsel, X * 4, Y * 4, 4, 4)
+                End Using
             Next
         Next
         For X = 0 To 200
@@ -84,27 +86,29 @@ Public Class Form1
     Private Sub Zeichnen()
         Try
             Dim FontGröße As Integer = Integer.Parse(LBFontsize.Text)
-            Dim BaumFont As New Font(ListBox1.Text, FontGröße, If(CBFett.Checked, FontStyle.Bold, FontStyle.Regular))
-            Dim y As Integer = -20
-            ' Moves the text down one pixel at a time, from y = -20, until row 15 has ink in
-            ' columns 0 to 63. This puts the glyph bottoms on the panel's last row. It gives up
-            ' after y = 20.
-            Do While True
-                PB.Image = BM
+            Using BaumFont As New Font(ListBox1.Text, FontGröße, If(CBFett.Checked, FontStyle.Bold, FontStyle.Regular)),
+                  Formatierung As New StringFormat(StringFormatFlags.NoFontFallback)
+                Dim y As Integer = -20
+                ' Moves the text down one pixel at a time, from y = -20, until row 15 has ink in
+                ' columns 0 to 63. This puts the glyph bottoms on the panel's last row. It gives up
+                ' after y = 20.
+                Do While True
+                    PB.Image = BM
 
-                Dim MyGraphicsMem As Graphics = Graphics.FromImage(BM)
-                ' No antialiasing, so each pixel is pure black or white as isPunkt expects.
-                MyGraphicsMem.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
-                MyGraphicsMem.FillRectangle(System.Drawing.Brushes.White, 0, 0, BM.Width - 0, BM.Height - 0)
-                MyGraphicsMem.DrawString(TextBox1.Text, BaumFont, System.Drawing.Brushes.Black, -2, y, New StringFormat(StringFormatFlags.NoFontFallback))
-                MyGraphicsMem.Dispose()
-                For x As Integer = 0 To 63
-                    Dim A As Color = BM.GetPixel(x, 15)
-                    If A.ToArgb = Color.Black.ToArgb Then Exit Do
-                Next
-                y = y + 1
-                If y > 20 Then Exit Do
-            Loop
+                    Dim MyGraphicsMem As Graphics = Graphics.FromImage(BM)
+                    ' No antialiasing, so each pixel is pure black or white as isPunkt expects.
+                    MyGraphicsMem.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
+                    MyGraphicsMem.FillRectangle(System.Drawing.Brushes.White, 0, 0, BM.Width - 0, BM.Height - 0)
+                    MyGraphicsMem.DrawString(TextBox1.Text, BaumFont, System.Drawing.Brushes.Black, -2, y, Formatierung)
+                    MyGraphicsMem.Dispose()
+                    For x As Integer = 0 To 63
+                        Dim A As Color = BM.GetPixel(x, 15)
+                        If A.ToArgb = Color.Black.ToArgb Then Exit Do
+                    Next
+                    y = y + 1
+                    If y > 20 Then Exit Do
+                Loop
+            End Using
 
             Copy(BM)
 
@@ -156,21 +160,26 @@ Public Class Form1
     Private Sub Uebertragen()
         Dim Fehler As Integer = 50
         SP.Open()
-        SP.Write("F")
-        ReadOne()
-        SP.Write("L")
+        Try
+            SP.Write("F")
+            ReadOne()
+            SP.Write("L")
 
-        ReadOne()
-        SP.Write(Header, 0, Header.GetLength(0))
+            ReadOne()
+            SP.Write(Header, 0, Header.GetLength(0))
 
-        ReadOne()
-        SP.Write(Daten, 0, 384)
-        ReadOne()
-        SP.Write(Ende, 0, Ende.GetLength(0))
-        ReadOne()
-        SP.Write("G")
-        ReadOne()
-        SP.Close()
+            ReadOne()
+            ' Header and Ende carry their values as hex digits in ASCII; the 192 picture bytes Daten(1) to
+            ' Daten(192) go the same way, as 384 digits.
+            SP.Write(BitConverter.ToString(Daten, 1, 192).Replace("-", "").ToLower)
+            ReadOne()
+            SP.Write(Ende, 0, Ende.GetLength(0))
+            ReadOne()
+            SP.Write("G")
+            ReadOne()
+        Finally
+            SP.Close()
+        End Try
 
     End Sub
 
@@ -180,10 +189,13 @@ Public Class Form1
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         SP.Open()
-        SP.Write("X")
-        System.Threading.Thread.Sleep(100)
-        Dim Y As Integer = SP.ReadChar
-        SP.Close()
+        Try
+            SP.Write("X")
+            System.Threading.Thread.Sleep(100)
+            Dim Y As Integer = SP.ReadChar
+        Finally
+            SP.Close()
+        End Try
 
     End Sub
 
