@@ -37,6 +37,7 @@ Public Class Form1
         Dim X3, XX As Integer
         PB2.Image = BM2
         Dim MyGraphicsMem As Graphics = Graphics.FromImage(BM2)
+        Dim Pinsel As New SolidBrush(Color.White)
 
         Wert = 0
         Y2 = 128
@@ -45,9 +46,8 @@ Public Class Form1
             For Y = 0 To 15
                 Dim A As Color = BM.GetPixel(X, Y)
                 ' The preview is scaled 4×, so BM2 must be 384×64.
-                Using Pinsel As New SolidBrush(A)
-                    MyGraphicsMem.FillRectangle(Pinsel, X * 4, Y * 4, 4, 4)
-                End Using
+                Pinsel.Color = A
+                MyGraphicsMem.FillRectangle(Pinsel, X * 4, Y * 4, 4, 4)
             Next
         Next
         For X = 0 To 200
@@ -81,6 +81,7 @@ Public Class Form1
 
 
 
+        Pinsel.Dispose()
         MyGraphicsMem.Dispose()
     End Sub
     Private Sub Zeichnen()
