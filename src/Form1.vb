@@ -33,15 +33,12 @@ Public Class Form1
     ''' 1 + 4 = 5.
     ''' </summary>
     Public Sub Copy(ByVal BM As Bitmap)
-        Dim Y, X, Y2, Y3, YY, Wert As Integer
+        Dim Y, X, Y2, Y3, YY As Integer
         Dim X3, XX As Integer
         PB2.Image = BM2
         Dim MyGraphicsMem As Graphics = Graphics.FromImage(BM2)
         Dim Pinsel As New SolidBrush(Color.White)
 
-        Wert = 0
-        Y2 = 128
-        YY = 0
         For X = 0 To 95
             For Y = 0 To 15
                 Dim A As Color = BM.GetPixel(X, Y)
@@ -54,7 +51,6 @@ Public Class Form1
             Daten(X) = 0
         Next
 
-        Dim B As Color = BM.GetPixel(7, 0)
         ' Three bands of 32 columns. Each band fills 64 bytes, offset by 64, so data lands in
         ' Daten(1) to Daten(192).
         For Y3 = 0 To 2
@@ -99,7 +95,7 @@ Public Class Form1
                     Dim MyGraphicsMem As Graphics = Graphics.FromImage(BM)
                     ' No antialiasing, so each pixel is pure black or white as isPunkt expects.
                     MyGraphicsMem.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
-                    MyGraphicsMem.FillRectangle(System.Drawing.Brushes.White, 0, 0, BM.Width - 0, BM.Height - 0)
+                    MyGraphicsMem.FillRectangle(System.Drawing.Brushes.White, 0, 0, BM.Width, BM.Height)
                     MyGraphicsMem.DrawString(TextBox1.Text, BaumFont, System.Drawing.Brushes.Black, -2, y, Formatierung)
                     MyGraphicsMem.Dispose()
                     For x As Integer = 0 To 63
@@ -159,7 +155,6 @@ Public Class Form1
     End Sub
 
     Private Sub Uebertragen()
-        Dim Fehler As Integer = 50
         SP.Open()
         Try
             SP.Write("F")
@@ -193,7 +188,7 @@ Public Class Form1
         Try
             SP.Write("X")
             System.Threading.Thread.Sleep(100)
-            Dim Y As Integer = SP.ReadChar
+            SP.ReadChar()
         Finally
             SP.Close()
         End Try
