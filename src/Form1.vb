@@ -15,7 +15,7 @@ Public Class Form1
     Dim Ende() As Byte = {&H52, &H66, &H66, &H30, &H31, &H30, &H35, &H30, &H30, &H30, &H30, &H30, &H30, &H30, &H30, &H30, &H30, &H31, &H34, &H30, &H62, &H30, &H36, &H30, &H65, &H31, &H32, &H31, &H61, &H33, &H37, &H30, &H32, &H51}
     Dim Daten(205) As Byte
     Dim M As Integer = 0
-    Dim x As Integer = 0
+    Dim Zaehler As Integer = 0
     Dim inv As Boolean = True
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -83,7 +83,7 @@ Public Class Form1
     Private Sub Zeichnen()
         Try
             Dim FontGröße As Integer = Integer.Parse(LBFontsize.Text)
-            Using BaumFont As New Font(ListBox1.Text, FontGröße, If(CBFett.Checked, FontStyle.Bold, FontStyle.Regular)),
+            Using Schrift As New Font(ListBox1.Text, FontGröße, If(CBFett.Checked, FontStyle.Bold, FontStyle.Regular)),
                   Formatierung As New StringFormat(StringFormatFlags.NoFontFallback)
                 Dim y As Integer = -20
                 ' Moves the text down one pixel at a time, from y = -20, until row 15 has ink in
@@ -96,7 +96,7 @@ Public Class Form1
                     ' No antialiasing, so each pixel is pure black or white as isPunkt expects.
                     MyGraphicsMem.TextRenderingHint = Drawing.Text.TextRenderingHint.SingleBitPerPixelGridFit
                     MyGraphicsMem.FillRectangle(System.Drawing.Brushes.White, 0, 0, BM.Width, BM.Height)
-                    MyGraphicsMem.DrawString(TextBox1.Text, BaumFont, System.Drawing.Brushes.Black, -2, y, Formatierung)
+                    MyGraphicsMem.DrawString(TextBox1.Text, Schrift, System.Drawing.Brushes.Black, -2, y, Formatierung)
                     MyGraphicsMem.Dispose()
                     For x As Integer = 0 To 63
                         Dim A As Color = BM.GetPixel(x, 15)
@@ -206,9 +206,9 @@ Public Class Form1
     End Sub
 
     Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
-        TextBox1.Text = "A/B" + x.ToString.PadLeft(5)
+        TextBox1.Text = "A/B" + Zaehler.ToString.PadLeft(5)
         Zeichnen()
-        x = x + 1
+        Zaehler = Zaehler + 1
         Send_UDP(False)
     End Sub
 

@@ -25,11 +25,11 @@ Public Class XMLLadenSpeichern
             Next
         Next
 
-        Dim writer2 As New System.Xml.Serialization.XmlSerializer(Inhalt.GetType)
+        Dim writer As New System.Xml.Serialization.XmlSerializer(Inhalt.GetType)
         Dim file As System.IO.StreamWriter = Nothing
         Try
             file = New System.IO.StreamWriter("LED.XML")
-            writer2.Serialize(file, Inhalt)
+            writer.Serialize(file, Inhalt)
         Finally
             If file IsNot Nothing Then file.Close()
         End Try

@@ -32,7 +32,7 @@ Public Class ucText
         TE.typText.Y = UcXY1.UDY.Value
     End Sub
 
-    Private Sub TB_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBFett.CheckedChanged, CBKursiv.CheckedChanged, CBUnterstrichen.CheckedChanged, UDFontsize.ValueChanged, FLB.SelectedIndexChanged
+    Private Sub Schrift_geaendert(ByVal sender As Object, ByVal e As System.EventArgs) Handles CBFett.CheckedChanged, CBKursiv.CheckedChanged, CBUnterstrichen.CheckedChanged, UDFontsize.ValueChanged, FLB.SelectedIndexChanged
         ' Only a font selection updates the label; size and style changes leave it unchanged.
         If sender Is FLB Then LFont.Text = "Fontname: " & FLB.Text 'Fontname anzeigen
         RaiseEvent geaendert(Me)
